@@ -22,8 +22,9 @@ Public Class Main
         Dim objResp As System.Net.WebResponse = Nothing
         Try
             objResp = objWebReq.GetResponse
-            ' A zero or unknown (-1) length counts as no connection, the same as a failed request.
-            If objResp.ContentLength > 0 Then
+            ' A zero length counts as no connection, the same as a failed request; an unknown
+            ' length (-1), as in a chunked answer, does not.
+            If objResp.ContentLength <> 0 Then
                 If objResp IsNot Nothing Then
                     objResp.Close()
                 End If
@@ -74,25 +75,22 @@ Public Class Main
                         sbUrl.Append("http://maps.google.com/maps?q=")
                         ' Comparing a String with Nothing in VB is also true for "", so an empty
                         ' field falls back to the stored default. With street "Rua A", code "1000"
-                        ' and city "Porto" the query reads "Rua A, 1000 Porto," followed by the
-                        ' country.
-                        sbUrl.Append(If(Me.MapCustomerStreet = Nothing, My.Settings.MyAddress.ToString & ", ", Me.MapCustomerStreet & ", "))
-                        sbUrl.Append(If(Me.MapPostalCode = Nothing, My.Settings.MyPostalCode & " ", Me.MapPostalCode & " "))
-                        sbUrl.Append(If(Me.MapCity = Nothing, My.Settings.MyPostalCity & ", ", Me.MapCity & ","))
+                        ' and city "Porto" the query reads "Rua A, 1000 Porto," URL-encoded, followed
+                        ' by the country.
+                        sbUrl.Append(System.Uri.EscapeDataString(If(Me.MapCustomerStreet = Nothing, My.Settings.MyAddress.ToString & ", ", Me.MapCustomerStreet & ", ")))
+                        sbUrl.Append(System.Uri.EscapeDataString(If(Me.MapPostalCode = Nothing, My.Settings.MyPostalCode & " ", Me.MapPostalCode & " ")))
+                        sbUrl.Append(System.Uri.EscapeDataString(If(Me.MapCity = Nothing, My.Settings.MyPostalCity & ", ", Me.MapCity & ",")))
                         sbUrl.Append(My.Settings.MyCountry)
                         'output=embed makes the map clean so it will present nice in the application
                         'z=60 makes the map zoomed in to the max
                         sbUrl.Append("&output=embed&z=60")
 
                         wBrowser.Navigate(sbUrl.ToString())
-                        txtAddress.Text = Me.MapCustomerStreet.ToString()
-                        txtPostalCode.Text = Me.MapPostalCode.ToString()
-                        txtPostalCity.Text = Me.MapCity.ToString()
+                        txtAddress.Text = If(Me.MapCustomerStreet = Nothing, My.Settings.MyAddress, Me.MapCustomerStreet)
+                        txtPostalCode.Text = If(Me.MapPostalCode = Nothing, My.Settings.MyPostalCode, Me.MapPostalCode)
+                        txtPostalCity.Text = If(Me.MapCity = Nothing, My.Settings.MyPostalCity, Me.MapCity)
 
                         ' Reset so that a later call without fresh values uses the stored default.
-                        ' After this the properties are Nothing, so callers set all three before
-                        ' calling again; otherwise the ToString calls above throw into the catch
-                        ' below, after navigation has begun.
                         Me.MapCustomerStreet = Nothing
                         Me.MapPostalCode = Nothing
                         Me.MapCity = Nothing
@@ -140,10 +138,10 @@ Public Class Main
         End Try
     End Sub
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrint.Click
-        wBrowser.ShowPrintPreviewDialog()
         If String.Compare(wBrowser.Document.Title, Nothing) = 0 Then
-            wBrowser.Document.Title = String.Format("{0} ,{1} ,{1}", Me.txtAddress.Text.Trim, Me.txtPostalCity.Text.Trim)
+            wBrowser.Document.Title = String.Format("{0} ,{1} ,{2}", Me.txtAddress.Text.Trim, Me.txtPostalCode.Text.Trim, Me.txtPostalCity.Text.Trim)
         End If
+        wBrowser.ShowPrintPreviewDialog()
     End Sub
     Private Sub btnPageSetUp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPageSetUp.Click
         wBrowser.ShowPageSetupDialog()

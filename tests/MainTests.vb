@@ -7,18 +7,30 @@ Imports Xunit
 Public Class MainTests
     Implements IDisposable
 
-    Private Shared ReadOnly StandIn As WebProxy = StartStandIn()
+    Private Shared ReadOnly StandIn As WebProxy = StartHost(AddressOf WebStandIn.Serve)
     Private ReadOnly Messages As New List(Of String)
     Private WithEvents MessageCloser As Windows.Forms.Timer
     Private Form As Main
 
-    Private Shared Function StartStandIn() As WebProxy
+    Private Shared Function StartHost(ByVal serve As Action(Of TcpListener)) As WebProxy
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
-        Dim server As New Thread(Sub() WebStandIn.Serve(listener)) With {.IsBackground = True}
+        Dim server As New Thread(Sub() serve(listener)) With {.IsBackground = True}
         server.Start()
         Return New WebProxy("http://127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port)
     End Function
+
+    ' Answers one request as many servers do: in chunks, with no Content-Length.
+    Private Shared Sub AnswerInChunks(ByVal listener As TcpListener)
+        Using client As TcpClient = listener.AcceptTcpClient(), stream As NetworkStream = client.GetStream()
+            Dim reader As New IO.StreamReader(stream)
+            Do While reader.ReadLine() <> ""
+            Loop
+            Dim answer As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Transfer-Encoding: chunked" & vbCrLf &
+                "Connection: close" & vbCrLf & vbCrLf & "2" & vbCrLf & "ok" & vbCrLf & "0" & vbCrLf & vbCrLf)
+            stream.Write(answer, 0, answer.Length)
+        End Using
+    End Sub
 
     ' A message box is modal: the timer closes it from the message loop it runs, and keeps its caption.
     Private Sub WatchMessages()
@@ -59,6 +71,9 @@ Public Class MainTests
         Assert.Equal("Rua Augusta 10", main.txtDefaultAddress.Text)
         Assert.Equal("1100-053", main.txtDefaultZipCode.Text)
         Assert.Equal("Lisboa", main.txtDefaultPostalCity.Text)
+        Assert.Equal("Rua Augusta 10", main.txtAddress.Text)
+        Assert.Equal("1100-053", main.txtPostalCode.Text)
+        Assert.Equal("Lisboa", main.txtPostalCity.Text)
         Assert.Empty(Messages)
         Assert.Null(main.MapCustomerStreet)
     End Sub
@@ -123,6 +138,8 @@ Public Class MainTests
     Public Sub ConnectionCheckSucceedsThroughTheStandIn()
         WatchMessages()
 
+        Assert.True(Main.IsInternetConnAvailable())
+        WebRequest.DefaultWebProxy = StartHost(AddressOf AnswerInChunks)
         Assert.True(Main.IsInternetConnAvailable())
         Assert.Empty(Messages)
     End Sub
