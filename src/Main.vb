@@ -43,7 +43,7 @@ Public Class Main
                 objResp.Close()
             End If
             objWebReq = Nothing
-            MessageBox.Show(ex.Message.ToString())
+            MessageBox.Show(ex.Message)
             Return False
         End Try
     End Function
@@ -77,7 +77,7 @@ Public Class Main
                         ' field falls back to the stored default. With street "Rua A", code "1000"
                         ' and city "Porto" the query reads "Rua A, 1000 Porto," URL-encoded, followed
                         ' by the country.
-                        sbUrl.Append(System.Uri.EscapeDataString(If(Me.MapCustomerStreet = Nothing, My.Settings.MyAddress.ToString & ", ", Me.MapCustomerStreet & ", ")))
+                        sbUrl.Append(System.Uri.EscapeDataString(If(Me.MapCustomerStreet = Nothing, My.Settings.MyAddress & ", ", Me.MapCustomerStreet & ", ")))
                         sbUrl.Append(System.Uri.EscapeDataString(If(Me.MapPostalCode = Nothing, My.Settings.MyPostalCode & " ", Me.MapPostalCode & " ")))
                         sbUrl.Append(System.Uri.EscapeDataString(If(Me.MapCity = Nothing, My.Settings.MyPostalCity & ", ", Me.MapCity & ",")))
                         sbUrl.Append(My.Settings.MyCountry)
@@ -97,7 +97,7 @@ Public Class Main
                         sbUrl = Nothing
 
                     Catch ex As Exception
-                        MessageBox.Show(ex.Message.ToString())
+                        MessageBox.Show(ex.Message)
                     End Try
                 End If
             End With
@@ -153,16 +153,16 @@ Public Class Main
     End Sub
 
     Private Sub Main_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Me.txtAddress.Text = My.Settings.MyAddress.ToString()
-        Me.txtPostalCode.Text = My.Settings.MyPostalCode.ToString()
-        Me.txtPostalCity.Text = My.Settings.MyPostalCity.ToString()
+        Me.txtAddress.Text = My.Settings.MyAddress
+        Me.txtPostalCode.Text = My.Settings.MyPostalCode
+        Me.txtPostalCity.Text = My.Settings.MyPostalCity
         GetMap()
     End Sub
 
     Private Sub btnSetDefault_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetDefault.Click
-        My.Settings.MyAddress = Me.txtDefaultAddress.Text.ToString()
-        My.Settings.MyPostalCode = Me.txtDefaultZipCode.Text.ToString()
-        My.Settings.MyPostalCity = Me.txtDefaultPostalCity.Text.ToString()
+        My.Settings.MyAddress = Me.txtDefaultAddress.Text
+        My.Settings.MyPostalCode = Me.txtDefaultZipCode.Text
+        My.Settings.MyPostalCity = Me.txtDefaultPostalCity.Text
         My.Settings.Save()
 
         ' Shows the new default at once, in the map and in the search boxes.
